@@ -444,7 +444,7 @@ Public Class frmDictionaryEngKh
 
         ' The resource images are written to temp files so the HTML given to DocumentText can
         ' reference them by path. Old copies are deleted first.
-        x = My.Computer.FileSystem.SpecialDirectories.Temp & "\tmpdictcover.jpeg"
+        x = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "tmpdictcover.jpeg")
         If System.IO.File.Exists(x) = True Then
             Try
                 System.IO.File.Delete(x)
@@ -453,7 +453,7 @@ Public Class frmDictionaryEngKh
             End Try
         End If
 
-        y = My.Computer.FileSystem.SpecialDirectories.Temp & "\tmpdictlogo.png"
+        y = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "tmpdictlogo.png")
         If System.IO.File.Exists(y) = True Then
             Try
                 System.IO.File.Delete(y)
@@ -646,7 +646,8 @@ Public Class frmDictionaryEngKh
         End If
     End Sub
     Private Sub lblMail_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblMail.LinkClicked
-        ' Opens the default mail client addressed to the label text.
-        System.Diagnostics.Process.Start("mailto:" & lblMail.Text)
+        ' Opens the default mail client addressed to the label text. Mono hands no URL to the
+        ' desktop, so xdg-open is asked by name.
+        System.Diagnostics.Process.Start("xdg-open", "mailto:" & lblMail.Text)
     End Sub
 End Class
