@@ -28,7 +28,7 @@ Module Helpers
         ctl.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, New Object() {e})
     End Sub
 
-    ' Types text into txtWord, key by key as far as the handlers see it, then presses a key.
+    ' Puts text in txtWord and raises the key-up of its last keystroke, then presses a key.
     Sub Type(f As frmDictionaryEngKh, text As String, Optional key As Keys = Keys.None)
         f.txtWord.Text = text
         Raise(f.txtWord, "OnKeyUp", New KeyEventArgs(Keys.A))
