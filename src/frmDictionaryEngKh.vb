@@ -147,6 +147,7 @@ Public Class frmDictionaryEngKh
         If maxNum > 10000 Then
             cm.CommandText = "UPDATE tbl_word_recent SET ordernum=ordernum-9900"
             cm.ExecuteNonQuery()
+            minNum = minNum - 9900
         End If
 
         ' Drops the oldest entry once the span reaches 99, so about 100 recent words are kept when
@@ -611,10 +612,9 @@ Public Class frmDictionaryEngKh
     End Sub
     Private Sub picVoice_Click(sender As System.Object, e As System.EventArgs) Handles picVoice.Click
         Dim listVoice As System.Collections.ObjectModel.ReadOnlyCollection(Of System.Speech.Synthesis.InstalledVoice)
-        ' Item(0) below needs at least one installed voice for the current culture.
         listVoice = objVoice.GetInstalledVoices(Globalization.CultureInfo.CurrentCulture)
 
-        Dim v As System.Speech.Synthesis.VoiceInfo = listVoice.Item(0).VoiceInfo
+        Dim v As System.Speech.Synthesis.VoiceInfo = Nothing
 
         Dim rndNumber As Integer = 0
         Dim rndCount As Integer = 0

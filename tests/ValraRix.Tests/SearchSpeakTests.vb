@@ -31,6 +31,9 @@ Public Class SearchSpeakTests
         Try
             Raise(f.picVoice, "OnClick", EventArgs.Empty)
             Type(f, "bank")
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("km-KH")
+            Raise(f.picVoice, "OnClick", EventArgs.Empty)
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
             Raise(f.picVoice, "OnClick", EventArgs.Empty)
             Dim lines() As String = WaitFor(log, " bank").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
             Dim spoken() As String = lines.Where(Function(l) l.StartsWith("-v ")).ToArray()
