@@ -46,7 +46,7 @@ Public Class frmDictionaryEngKh
     End Sub
 
     'Event
-    Private Sub frmDictionaryKhEng_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmDictionaryEngKh_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         myCnn.Close()
         myCnn.Dispose()
     End Sub
@@ -357,7 +357,7 @@ Public Class frmDictionaryEngKh
             ShowMeaning()
         End If
     End Sub
-    Private Sub txtWordEng_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtWord.KeyUp
+    Private Sub txtWord_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtWord.KeyUp
         Dim intIndex As Integer
         Dim intIndex1 As Integer
 
