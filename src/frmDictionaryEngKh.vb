@@ -6,7 +6,7 @@ Public Class frmDictionaryEngKh
     Private _word As String = ""
     Private _wordID As Long = 0
     Dim objVoice As New System.Speech.Synthesis.SpeechSynthesizer
-    Private WithEvents x As HtmlDocument
+    Private WithEvents htmlDoc As HtmlDocument
 
     Private Function GetPD() As String
         Return "DATABASE_PASSWORD_PLACEHOLDER"
@@ -15,14 +15,14 @@ Public Class frmDictionaryEngKh
         Dim sql As String = ""
         Dim da As OleDbDataAdapter
         Dim dt As New DataTable
-        Dim setna As Integer = 0
+        Dim wordCount As Integer = 0
 
         ' The WHERE 1=1 lets this optional condition be appended without changing the query shape.
         If isParentWordOnly = True Then sql = " AND parentid=0"
         da = New OleDbDataAdapter("SELECT COUNT(*) FROM tbl_word_english WHERE 1=1 " & sql, myCnn)
         da.Fill(dt)
 
-        If dt.Rows.Count > 0 Then If (dt.Rows(0)(0) & "") = "" Then setna = 0 Else setna = CInt(dt.Rows(0)(0))
+        If dt.Rows.Count > 0 Then If (dt.Rows(0)(0) & "") = "" Then wordCount = 0 Else wordCount = CInt(dt.Rows(0)(0))
 
         dt.Dispose()
         da.Dispose()
@@ -407,11 +407,11 @@ Public Class frmDictionaryEngKh
     End Sub
     Private Sub wbShowWord_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles wbShowWord.DocumentCompleted
         Dim link As HtmlElement
-        x = wbShowWord.Document
+        htmlDoc = wbShowWord.Document
         ' Words in the recent and favourite lists are rendered as links. Hooking them on every
         ' load lets a click open that word.
-        For Each link In x.Links
-            AddHandler link.Click, AddressOf y_Click
+        For Each link In htmlDoc.Links
+            AddHandler link.Click, AddressOf link_Click
         Next
 
         ' Focus goes back to txtWord so that typing and Enter keep working after each page loads.
@@ -419,7 +419,7 @@ Public Class frmDictionaryEngKh
         txtWord.SelectionStart = txtWord.Text.Length
         txtWord.SelectionLength = txtWord.Text.Length
     End Sub
-    Private Sub y_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.HtmlElementEventArgs)
+    Private Sub link_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.HtmlElementEventArgs)
         Dim elem As HtmlElement = DirectCast(sender, HtmlElement)
         Dim i As Integer
 
@@ -439,26 +439,26 @@ Public Class frmDictionaryEngKh
     End Sub
     Private Sub ShowAboutUs()
         Dim txt As String = ""
-        Dim x As String = ""
-        Dim y As String = ""
+        Dim coverFile As String = ""
+        Dim logoFile As String = ""
         Dim blnIsDeletedFile As Boolean = True
 
         ' The resource images are written to temp files so the HTML given to DocumentText can
         ' reference them by path. Old copies are deleted first.
-        x = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "tmpdictcover.jpeg")
-        If System.IO.File.Exists(x) = True Then
+        coverFile = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "tmpdictcover.jpeg")
+        If System.IO.File.Exists(coverFile) = True Then
             Try
-                System.IO.File.Delete(x)
-            Catch lngError As Exception
+                System.IO.File.Delete(coverFile)
+            Catch ex As Exception
                 blnIsDeletedFile = False
             End Try
         End If
 
-        y = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "tmpdictlogo.png")
-        If System.IO.File.Exists(y) = True Then
+        logoFile = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "tmpdictlogo.png")
+        If System.IO.File.Exists(logoFile) = True Then
             Try
-                System.IO.File.Delete(y)
-            Catch lngError As Exception
+                System.IO.File.Delete(logoFile)
+            Catch ex As Exception
                 blnIsDeletedFile = False
             End Try
         End If
@@ -466,12 +466,12 @@ Public Class frmDictionaryEngKh
         ' If an old copy could not be deleted, the page is not rebuilt and the browser keeps its
         ' current content.
         If blnIsDeletedFile = True Then
-            My.Resources.cover.Save(x)
-            My.Resources.logo.Save(y)
+            My.Resources.cover.Save(coverFile)
+            My.Resources.logo.Save(logoFile)
 
             txt = txt & "<div align=""center""><span style=""font-family:'Khmer OS Muol'; color:green; font-size: 16px;"">កម្មវិធីវចនានុក្រម" & _
                    "<br>បច្ចេកសព្ទ សេដ្ឋកិច្ច និង សង្គម</span><br>&nbsp;" & _
-                  "<br><img src=""" & y & """></img><br>&nbsp;" & _
+                  "<br><img src=""" & logoFile & """></img><br>&nbsp;" & _
                   "<br><span style=""font-family:'Khmer Kep'; color:black; font-size: 16px;"">ជំនាន់ទី ១.០</span>" & _
                   "<br><span style=""font-family:'Khmer Kep'; color:black; font-size: 16px;"">ចំនួនពាក្យ និងឃ្លាសរុប៖  ៣២១៩៨</span>" & _
                   "<br>&nbsp;<br><span style='font-family: Khmer Kep; font-size:12pt; color=black;'>សូមគោរពថ្លែង​អំណរគុណ​ឯកឧត្តម បណ្ឌិត ទេសរដ្ឋមន្ត្រី " & _
@@ -484,7 +484,7 @@ Public Class frmDictionaryEngKh
                         "<span style='font-family: Khmer Kep; font-size:16px; color=black;'>បណ្ឌិតវិទ្យាសាស្ត្រសេដ្ឋកិច្ច</span></span></td></tr></table>"
 
             txt = txt & "<br>&nbsp;<br>" & My.Resources.aboutwg
-            txt = txt & "<br>&nbsp;<br><hr><br>&nbsp;<br><img src=""" & x & """ width=100%></img>"
+            txt = txt & "<br>&nbsp;<br><hr><br>&nbsp;<br><img src=""" & coverFile & """ width=100%></img>"
 
             wbShowWord.DocumentText = txt
         End If
