@@ -189,7 +189,6 @@ Public Class frmDictionaryEngKh
     ''' commas, and each new type opens a coloured label.
     ''' </summary>
     Private Function getMeaning(ByVal parWordID As Long, ByVal parWord As String) As String
-        Dim sql As String = ""
         Dim cm As OleDbCommand
         Dim rd As OleDbDataReader
         Dim intCount As Integer
@@ -204,7 +203,6 @@ Public Class frmDictionaryEngKh
                               " WHERE word_eng_id=" & parWordID & " ORDER BY [type], idek", myCnn)
         rd = cm.ExecuteReader
         intCount = 0
-        sql = ""
 
         getMeaning = "<font style=""font-family:'Khmer Kep'; font-size:12pt; color:#000000; font-weight:bold; font-style:normal;"">" & _
                      parWord & "</font>"
@@ -536,7 +534,6 @@ Public Class frmDictionaryEngKh
     ''' empty input returns Nothing.
     ''' </summary>
     Public Function UnicodeString(ByVal str As String) As String
-        Dim s As String = ""
         Dim strAsc As String = ""
         Dim ss As Integer
 
@@ -547,7 +544,6 @@ Public Class frmDictionaryEngKh
     End Function
     Private Sub SearchKhmerWord(ByVal parText As String)
         Dim txt As String = ""
-        Dim sql As String = ""
         Dim cm As OleDbCommand
         Dim rd As OleDbDataReader
         Dim isResult As Boolean = False
